@@ -11,7 +11,7 @@ Partial Public Class Main
     ''' Startup order matters: the language loads first, control limits are set before stored values
     ''' are applied, and global options load before they are checked.
     ''' </summary>
-    Private Sub Main_Load()
+    Private Sub Main_Load() Handles Me.Load
 
         ' High Priority
         Process.GetCurrentProcess.PriorityBoostEnabled = True

@@ -475,7 +475,5 @@ Partial Public Class Main
 
 #End Region
 
-    Private Declare Ansi Function EmptyWorkingSet Lib "psapi.dll" (ByVal hProcess As Integer) As Integer
-
 End Class
 End Namespace

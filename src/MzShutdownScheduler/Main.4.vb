@@ -168,7 +168,7 @@ Retry:
         ' /l logs off only the current user.
         Shell(Environment.SystemDirectory & "\shutdown.exe /l", AppWinStyle.Hide)
     End Sub
-    Private Sub GlobalOptionsToolStripMenuItem_Click()
+    Private Sub GlobalOptionsToolStripMenuItem_Click() Handles GlobalOptionsToolStripMenuItem.Click
         Opts.ShowDialog()
     End Sub
     ''' <summary>
@@ -176,7 +176,7 @@ Retry:
     ''' if it holds exactly one MzUltimateTools/MzShutdownScheduler node, and its entry text is the
     ''' file name without ".xml", which Load_Translation turns back into the path.
     ''' </summary>
-    Private Sub ContextMenuStrip1_Opening()
+    Private Sub ContextMenuStrip1_Opening() Handles ContextMenuStrip2.Opening
         'Fill Laguage Combo List
         LaguageToolStripMenuItem.DropDownItems.Clear()
         Try
@@ -199,7 +199,7 @@ Retry:
         Catch
         End Try
     End Sub
-    Private Sub LanToolStripMenuItem_Click(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub LanToolStripMenuItem_Click(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles LaguageToolStripMenuItem.DropDownItemClicked
         _Language_ = e.ClickedItem.Text
         ' The display text is stored as-is because it doubles as the file name read on the next
         ' load.

@@ -12,6 +12,9 @@ Namespace MzShutdownScheduler
 Partial Public Class Main
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
+    ' These four methods come from another version of Main (TabControl1, TextBox9, a log file,
+    ' My.Settings.Language/Theme) and are kept out of the build; Main.4.vb holds this program's own.
+#If False Then
     ''' <summary>
     ''' The enabled state is only updated while TextBox9 is empty. When it holds text, neither
     ''' branch runs and the menu item keeps whatever state it had before.
@@ -136,6 +139,7 @@ Partial Public Class Main
     Private Sub GlobalOptionsToolStripMenuItem_Click() Handles GlobalOptionsToolStripMenuItem.Click
         TabControl1.SelectTab(3)
     End Sub
+#End If
 
     
 End Class
