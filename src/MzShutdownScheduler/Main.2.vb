@@ -58,7 +58,8 @@ Partial Public Class Main
         End If
 
         If Opts.KryptonCheckBox4.Checked = True Then
-            Send_to_tray()
+            ' Deferred until the window is shown: one hidden during its own Load is shown after it.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Send_to_tray))
         End If
 
     End Sub
@@ -114,9 +115,8 @@ Partial Public Class Main
         ' value.
         tmp = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzShutdownScheduler", "Date_Time", "0")
         If Not (tmp = "" Or tmp = "0" Or tmp Is Nothing) Then
-            ' The string is converted with the current culture, so it must be in a date format
-            ' that culture can read.
-            KryptonDateTimePicker2.Value = tmp
+            ' The stored time of day ("14:30:00") is put on the picker's own date.
+            KryptonDateTimePicker2.Value = KryptonDateTimePicker2.Value.Date + TimeSpan.Parse(tmp)
         End If
         tmp = Nothing
         '========================================================
@@ -157,8 +157,7 @@ Partial Public Class Main
         Dim AppsTo As String
 
         ' OpenSubKey returns Nothing for a missing key, and the empty Catch absorbs the resulting
-        ' exception. Both loops share this Try, so if AppsTo is missing, the S_Apps list is not
-        ' filled either.
+        ' exception. Each list has its own Try, so a missing AppsTo key leaves the S_Apps list filled.
         Try
             ' Program names are stored as value names, not value data, and the key is opened
             ' read-only.
@@ -170,6 +169,10 @@ Partial Public Class Main
 
             Next
 
+        Catch
+        End Try
+
+        Try
             ' This S_Apps is a subkey, separate from the S_Apps flag value read above.
             For Each AppsTo In My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzShutdownScheduler\S_Apps", False).GetValueNames
 

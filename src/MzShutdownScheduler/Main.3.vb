@@ -6,7 +6,7 @@ Partial Public Class Main
 
 #Region "Gartalin CODE"
 
-    Private Sub Me_Closing()
+    Private Sub Me_Closing() Handles Me.FormClosing
 
         ' The index is saved as-is, so the order of the combo items must match the switch values
         ' in ShutDown_NOW.
@@ -108,7 +108,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Browse_Sound()
+    Private Sub Browse_Sound() Handles KryptonButton1.Click
 
         OpenFileDialog1.Title = Me.Text
         OpenFileDialog1.Multiselect = False
@@ -117,7 +117,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Set_Sound_OR_Processes()
+    Private Sub Set_Sound_OR_Processes() Handles OpenFileDialog1.FileOk
 
         ' The filter string is what tells a sound pick from a program pick. It must stay identical
         ' to the one set in Browse_Sound.
@@ -135,7 +135,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Browse_Process()
+    Private Sub Browse_Process() Handles KryptonButton5.Click
 
         OpenFileDialog1.Title = Me.Text
         OpenFileDialog1.Multiselect = False
@@ -144,7 +144,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Remove_Process_Opts()
+    Private Sub Remove_Process_Opts() Handles KryptonButton4.Click
 
         Try
             KryptonListBox2.Items.Remove(KryptonListBox2.SelectedItem)
@@ -153,7 +153,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub NotifyIcon1_MouseDoubleClick()
+    Private Sub NotifyIcon1_MouseDoubleClick() Handles NotifyIcon1.MouseDoubleClick
 
         Me.ShowInTaskbar = True
         Me.WindowState = FormWindowState.Normal
@@ -161,19 +161,19 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Show_Options()
+    Private Sub Show_Options() Handles KryptonButton9.Click
 
         ContextMenuStrip2.Show(KryptonButton9, 0, 0)
 
     End Sub
 
-    Private Sub Add_On_Close()
+    Private Sub Add_On_Close() Handles KryptonButton2.Click
 
         Add_Pro.ShowDialog()
 
     End Sub
 
-    Private Sub Remove_On_Close()
+    Private Sub Remove_On_Close() Handles KryptonButton3.Click
 
         Try
             KryptonListBox1.Items.Remove(KryptonListBox1.SelectedItem)
@@ -186,7 +186,7 @@ Partial Public Class Main
     ''' The countdown and the set date both write to ToolStripLabel5, so enabling one disables the
     ''' other.
     ''' </summary>
-    Private Sub Time_Checked()
+    Private Sub Time_Checked() Handles KryptonCheckBox5.CheckedChanged
 
         If KryptonCheckBox5.Checked Then
 
@@ -204,7 +204,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Date_Checked()
+    Private Sub Date_Checked() Handles KryptonCheckBox6.CheckedChanged
 
         If KryptonCheckBox6.Checked Then
 
@@ -226,7 +226,7 @@ Partial Public Class Main
     ''' With no condition checked, every flag would be set on the first tick and shutdown would
     ''' start at once, so nothing is started.
     ''' </summary>
-    Private Sub Create_Schedule()
+    Private Sub Create_Schedule() Handles KryptonButton6.Click
 
         If KryptonCheckBox1.Checked = False And KryptonCheckBox2.Checked = False And KryptonCheckBox3.Checked = False And KryptonCheckBox5.Checked = False And KryptonCheckBox6.Checked = False Then
             Exit Sub
@@ -250,7 +250,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Abort_Schedule()
+    Private Sub Abort_Schedule() Handles KryptonButton7.Click
         KryptonButton6.Enabled = True
         KryptonHeaderGroup2.Enabled = True
         KryptonButton7.Enabled = False
@@ -258,7 +258,7 @@ Partial Public Class Main
         Schedule_Started = False
     End Sub
 
-    Private Sub Send_to_tray()
+    Private Sub Send_to_tray() Handles KryptonButton8.Click
 
         Me.ShowInTaskbar = False
         Me.Hide()
@@ -271,7 +271,7 @@ Partial Public Class Main
     ''' An unchecked condition counts as already met. The shutdown steps run only on a tick where
     ''' all five flags are set.
     ''' </summary>
-    Private Sub Scheduler_Timer_Tick()
+    Private Sub Scheduler_Timer_Tick() Handles Scheduler_Timer.Tick
 
         If KryptonCheckBox1.Checked Then
             Programs_Engine()
@@ -346,8 +346,8 @@ Partial Public Class Main
                 Query
             ' Only ticks below the level add to the count, and a higher reading does not reset it,
             ' so the ticks need not be consecutive.
+            CountDown.ToolStripLabel2.Text = CND(2) & " " & Cpu_Usage
             If Cpu_Usage < KryptonNumericUpDown1.Value Then
-                CountDown.ToolStripLabel2.Text = CND(2) & " " & Cpu_Usage
                 cpu_for = cpu_for + 1
                 If cpu_for >= KryptonNumericUpDown5.Value Then
                     CountDown.ToolStripLabel2.Text = CND(2) & " " & CND(5)
@@ -395,13 +395,13 @@ Partial Public Class Main
     Private Sub Date_Engine()
 
         If Date_Time_Done = False Then
-            dspan = KryptonDateTimePicker1.Value.Date - DateTime.Now
-            dspan2 = KryptonDateTimePicker2.Value.Date - DateTime.Now
-            CountDown.ToolStripLabel5.Text = CND(4) & " " & Int(dspan.TotalHours) + dspan2.Hours & ":" & dspan2.Minutes & ":" & dspan2.Seconds
+            ' The time left until the date of KryptonDateTimePicker1 at the time of KryptonDateTimePicker2.
+            dspan = KryptonDateTimePicker1.Value.Date + KryptonDateTimePicker2.Value.TimeOfDay - DateTime.Now
+            CountDown.ToolStripLabel5.Text = CND(4) & " " & Int(dspan.TotalHours) & ":" & dspan.Minutes & ":" & dspan.Seconds
             ' The target is only checked on the picked date. On any other day this condition never
             ' completes.
             If KryptonDateTimePicker1.Value.Date = Date.Today Then
-                If KryptonDateTimePicker1.Value.Hour <= Date.Now.Hour And KryptonDateTimePicker1.Value.Minute <= Date.Now.Minute And KryptonDateTimePicker1.Value.Second <= Date.Now.Second Then
+                If dspan.Ticks <= 0 Then
                     CountDown.ToolStripLabel5.Text = CND(4) & " " & CND(5)
                     Date_Time_Done = True
                 End If
@@ -466,10 +466,10 @@ Partial Public Class Main
 
         ' Index 0 to 3 maps to shut down, restart, hibernate and log off. Any other index sends
         ' nothing.
-        If KryptonComboBox1.SelectedIndex = 0 Then : Shell(shutdown_path & "\shutdown.exe /s", AppWinStyle.Hide, , -1) : End If
-        If KryptonComboBox1.SelectedIndex = 1 Then : Shell(shutdown_path & "\shutdown.exe /r", AppWinStyle.Hide, , -1) : End If
-        If KryptonComboBox1.SelectedIndex = 2 Then : Shell(shutdown_path & "\shutdown.exe /h", AppWinStyle.Hide, , -1) : End If
-        If KryptonComboBox1.SelectedIndex = 3 Then : Shell(shutdown_path & "\shutdown.exe /l", AppWinStyle.Hide, , -1) : End If
+        If KryptonComboBox1.SelectedIndex = 0 Then : Shell(shutdown_path & "\shutdown.exe /s" & sleep_ & force_, AppWinStyle.Hide, , -1) : End If
+        If KryptonComboBox1.SelectedIndex = 1 Then : Shell(shutdown_path & "\shutdown.exe /r" & sleep_ & force_, AppWinStyle.Hide, , -1) : End If
+        If KryptonComboBox1.SelectedIndex = 2 Then : Shell(shutdown_path & "\shutdown.exe /h" & sleep_ & force_, AppWinStyle.Hide, , -1) : End If
+        If KryptonComboBox1.SelectedIndex = 3 Then : Shell(shutdown_path & "\shutdown.exe /l" & sleep_ & force_, AppWinStyle.Hide, , -1) : End If
 
     End Sub
 

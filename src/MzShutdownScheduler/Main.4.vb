@@ -110,13 +110,11 @@ Retry:
                 LaguageToolStripMenuItem.Text = MainNode("lang").InnerText
                 ThemeToolStripMenuItem.Text = MainNode("thm").InnerText
                 CheckForUpdatesToolStripMenuItem.Text = MainNode("upd").InnerText
-                ' The dropdown is cleared first so a language switch replaces the four actions
-                ' instead of adding a second set.
-                ShutdownNowToolStripMenuItem.DropDownItems.Clear()
-                ShutdownNowToolStripMenuItem.DropDownItems.Add(MainNode("shtdwn").InnerText)
-                ShutdownNowToolStripMenuItem.DropDownItems.Add(MainNode("restrt").InnerText)
-                ShutdownNowToolStripMenuItem.DropDownItems.Add(MainNode("hbrnt").InnerText)
-                ShutdownNowToolStripMenuItem.DropDownItems.Add(MainNode("logoff").InnerText)
+                ' The four actions keep their own items, which their Click handlers are joined to.
+                ShutdownToolStripMenuItem.Text = MainNode("shtdwn").InnerText
+                RestartToolStripMenuItem.Text = MainNode("restrt").InnerText
+                StandByToolStripMenuItem.Text = MainNode("hbrnt").InnerText
+                LogOffToolStripMenuItem.Text = MainNode("logoff").InnerText
             Next
         Catch
             ' The first failure shows a notice and retries in English. A failing English file

@@ -1,0 +1,33 @@
+' Stand-in for Windows' shutdown.exe: it never powers anything off. It reads the arguments the
+' scheduler passes ("/s /t:30 /f" or "-s -t 30 -f") and reports the action asked for, its delay and
+' whether it is forced, on its output and as one line appended to $HOME/stand-ins.log.
+Module Shutdown
+
+    Function Main(ByVal args As String()) As Integer
+        Dim action As String = "nothing"
+        Dim delay As String = "0"
+        Dim forced As Boolean = False
+        For i As Integer = 0 To args.Length - 1
+            Dim arg As String = args(i).ToLowerInvariant().TrimStart("/"c, "-"c)
+            Select Case arg.Split(":"c)(0)
+                Case "s" : action = "shut down"
+                Case "r" : action = "restart"
+                Case "h" : action = "hibernate"
+                Case "l" : action = "log off"
+                Case "f" : forced = True
+                Case "t"
+                    If arg.Contains(":") Then
+                        delay = arg.Split(":"c)(1)
+                    ElseIf i + 1 < args.Length Then
+                        i += 1
+                        delay = args(i)
+                    End If
+            End Select
+        Next
+        Dim line As String = "shutdown: " & action & ", delay " & delay & " s, " & If(forced, "forced", "not forced")
+        Console.WriteLine(line)
+        IO.File.AppendAllText(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "stand-ins.log"), line & vbLf)
+        Return 0
+    End Function
+
+End Module
