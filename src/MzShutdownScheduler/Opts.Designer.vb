@@ -161,6 +161,7 @@ Partial Class Opts
         '
         Me.KryptonRadioButton1.Location = New System.Drawing.Point(8, 28)
         Me.KryptonRadioButton1.Name = "KryptonRadioButton1"
+        Me.KryptonRadioButton1.Size = New System.Drawing.Size(84, 20)
         Me.KryptonRadioButton1.TabIndex = 0
         Me.KryptonRadioButton1.Values.Text = "Horizontal"
         '
@@ -168,6 +169,7 @@ Partial Class Opts
         '
         Me.KryptonRadioButton2.Location = New System.Drawing.Point(96, 28)
         Me.KryptonRadioButton2.Name = "KryptonRadioButton2"
+        Me.KryptonRadioButton2.Size = New System.Drawing.Size(84, 20)
         Me.KryptonRadioButton2.TabIndex = 1
         Me.KryptonRadioButton2.Values.Text = "Vertical"
         '
@@ -175,6 +177,7 @@ Partial Class Opts
         '
         Me.KryptonRadioButton3.Location = New System.Drawing.Point(184, 28)
         Me.KryptonRadioButton3.Name = "KryptonRadioButton3"
+        Me.KryptonRadioButton3.Size = New System.Drawing.Size(84, 20)
         Me.KryptonRadioButton3.TabIndex = 2
         Me.KryptonRadioButton3.Values.Text = "Flow"
         '
@@ -182,6 +185,7 @@ Partial Class Opts
         '
         Me.KryptonRadioButton4.Location = New System.Drawing.Point(272, 28)
         Me.KryptonRadioButton4.Name = "KryptonRadioButton4"
+        Me.KryptonRadioButton4.Size = New System.Drawing.Size(84, 20)
         Me.KryptonRadioButton4.TabIndex = 3
         Me.KryptonRadioButton4.Values.Text = "Table"
         '

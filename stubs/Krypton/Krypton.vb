@@ -233,7 +233,6 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Public Sub New()
             Values = New ContentValues(Me)
-            AutoSize = True
         End Sub
     End Class
 
@@ -272,6 +271,9 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class KryptonNumericUpDown
         Inherits NumericUpDown
+
+        ' Kept but not applied: Mono draws right-aligned text under the spin buttons.
+        Public Shadows Property TextAlign As HorizontalAlignment
     End Class
 
     Public Class KryptonDateTimePicker
