@@ -2,7 +2,7 @@ Namespace MzShutdownSceduler
 Partial Public Class Form1
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Private Sub OnFormClose()
+    Private Sub OnFormClose() Handles Me.FormClosing
         If ComboBox1.SelectedIndex < 0 Then
             ' No selection (-1) is stored as 0 so the saved index is never negative.
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzShutdownSch", "ComboSel", 0, Microsoft.Win32.RegistryValueKind.DWord)
@@ -66,7 +66,7 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Private Sub eksodos()
+    Private Sub eksodos() Handles Me.FormClosed
         ' The tray icon is hidden before exiting so it does not stay in the notification area.
         NotifyIcon1.Visible = False
         Application.Exit()
@@ -87,7 +87,7 @@ Partial Public Class Form1
         ReduceMemory()
     End Sub
 
-    Private Sub kryptonbutton3_StopSch()
+    Private Sub kryptonbutton3_StopSch() Handles KryptonButton3.Click
         KryptonButton3.Enabled = False
         KryptonButton2.Enabled = True
         ' Both performance counters are closed here and are needed again on the next start.
@@ -99,7 +99,7 @@ Partial Public Class Form1
         Form2.Hide()
         Timer1.Stop()
     End Sub
-    Private Sub kryptonbutton2_StrtSch()
+    Private Sub kryptonbutton2_StrtSch() Handles KryptonButton2.Click
 
         ' Starting with every condition unchecked would let the first tick shut down at once, so
         ' at least one must be chosen.
@@ -112,8 +112,8 @@ Partial Public Class Form1
             Form2.ToolStripProgressBar1.Minimum = 0
             KryptonButton3.Enabled = True
             KryptonButton2.Enabled = False
-            ' The met flags and their consecutive-tick counters are cleared so a restart does not
-            ' reuse state from an earlier run.
+            ' The met flags, their consecutive-tick counters and the elapsed time are cleared so a
+            ' restart does not reuse state from an earlier run.
             ram1 = False
             giaram = 0
             cpu1 = False
@@ -123,7 +123,7 @@ Partial Public Class Form1
             net1 = False
             gianet = 0
             daytime1 = False
-
+            count = 0
 
             If Kryptoncheckbox2.Checked = True Then
                 processor = True
@@ -230,7 +230,7 @@ Partial Public Class Form1
         kryptonbutton3_StopSch()
     End Sub
 
-    Private Sub Timer1_Tick()
+    Private Sub Timer1_Tick() Handles Timer1.Tick
         If timeshut = True Then
             If est = False Then
                 ' The count is in milliseconds and grows by 1000 per tick. Dividing by 60000 gives

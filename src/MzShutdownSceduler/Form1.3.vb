@@ -11,8 +11,12 @@ Partial Public Class Form1
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     Private PlSound As String
-    Private PerfCount As System.Diagnostics.PerformanceCounter
-    Private perfCount2 As System.Diagnostics.PerformanceCounter
+    Private PerfCount As New System.Diagnostics.PerformanceCounter("Processor", "% Processor Time", "_Total")
+    Private perfCount2 As New System.Diagnostics.PerformanceCounter("Network Interface", "Bytes Received/sec", "MS TCP Loopback interface")
+    ' Each condition has an enable flag and a met flag; the counters count consecutive low ticks,
+    ' and count the milliseconds since the start.
+    Private ram, ram1, cpu1, progfor, est, net1, daytime, daytime1, processor, programs, network, timeshut As Boolean
+    Private giaram, cpufor, gianet, count As Integer
 
     ''' <summary>
     ''' Only chooses which counter PerfCount reads, here total processor time across all CPUs. Any
@@ -252,7 +256,8 @@ Partial Public Class Form1
 
         Dim dir As String
         dir = Environment.SystemDirectory
-        Shell(dir & "\shutdown.exe -r", AppWinStyle.Hide)
+        ' Stand-by hibernates, as the method list does.
+        Shell(dir & "\shutdown.exe -h", AppWinStyle.Hide)
     End Sub
     Private Sub LogOffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogOffToolStripMenuItem.Click
 

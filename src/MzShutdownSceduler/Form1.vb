@@ -39,6 +39,10 @@ Partial Public Class Form1
     Private WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
     Private WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
 
+    <DllImport("kernel32.dll")> _
+    Private Shared Function SetProcessWorkingSetSize(ByVal hProcess As IntPtr, ByVal dwMinimumWorkingSetSize As Integer, ByVal dwMaximumWorkingSetSize As Integer) As Integer
+    End Function
+
     ''' <summary>
     ''' SetProcessWorkingSetSize with -1 for both sizes asks Windows to trim this process's working
     ''' set as far as it can; pages come back on demand.
@@ -47,7 +51,7 @@ Partial Public Class Form1
         Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess
         SetProcessWorkingSetSize(myProcess.Handle, -1, -1)
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim CheckMemA As Integer
         Dim CheckMemB As Integer
         Dim CheckMemC As Integer
