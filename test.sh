@@ -3,7 +3,7 @@
 set -o pipefail
 cd "$(dirname "$0")"
 stubs=$PWD/stubs/bin
-dotnet build tests/Main.Tests/Main.Tests.vbproj -nologo -v q || exit 1
+for proj in tests/*/*.vbproj; do dotnet build "$proj" -nologo -v q || exit 1; done
 total=0; failed=0
 for dir in tests/*/bin/Debug/net48; do
   name=$(basename "$(dirname "$(dirname "$(dirname "$dir")")")")

@@ -352,7 +352,7 @@ Partial Public Class Form1
         Else
             DateTimePicker1.Enabled = False
             DateTimePicker2.Enabled = False
-            Kryptoncheckbox5.Checked = False
+            ' Kryptoncheckbox5 keeps its state, so Form1_Load's call here leaves the stored ShutdownOn.
             Kryptoncheckbox5.Enabled = True
         End If
     End Sub

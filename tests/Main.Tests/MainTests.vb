@@ -4,6 +4,11 @@ Imports ComponentFactory.Krypton.Toolkit
 Imports MzShutdownScheduler
 
 Public Class MainTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Reset(keepSettings:=True)
+    End Sub
 
     Private Shared Function Item(ByVal text As String) As KryptonListItem
         Return New KryptonListItem With {.ShortText = text}
