@@ -90,7 +90,6 @@ Partial Public Class Main
     ''' TimeSpan fields start as TimeSpan.Zero.
     ''' </summary>
     Dim dspan As TimeSpan
-    Dim dspan2 As TimeSpan
 
     ''' <summary>
     ''' InitializeComponent must run first. Until it does, every WithEvents field is Nothing and no

@@ -342,6 +342,7 @@ Public Class MainTests
                             My.MyProject.Forms.Opts.KryptonTextBox1.Text = "Left"
                             My.MyProject.Forms.Opts.KryptonRadioButton3.Checked = True
                             My.MyProject.Forms.Opts.KryptonCheckBox1.Checked = True
+                            My.MyProject.Forms.Opts.KryptonCheckBox3.Checked = True
                             My.MyProject.Forms.Opts.KryptonButton1.PerformClick()
                         Else
                             notices.Add(Said(f))
@@ -353,6 +354,7 @@ Public Class MainTests
         Assert.Equal(ToolStripLayoutStyle.Flow, My.MyProject.Forms.CountDown.ToolStrip1.LayoutStyle)
         Assert.True(My.MyProject.Forms.CountDown.TopMost)
         Assert.Equal(50, My.Computer.Registry.GetValue(Key, "Opt_Opacity", 0))
+        Assert.Equal("""" & Application.ExecutablePath & """", My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "MzShutdownScheduler", ""))
     End Sub
 
     <Fact>
@@ -371,6 +373,10 @@ Public Class MainTests
             Raise(main.LaguageToolStripMenuItem, "OnDropDownItemClicked", New ToolStripItemClickedEventArgs(items.First(Function(x) x.Text = "Test")))
             Assert.Equal("Go", main.KryptonButton6.Text)
             Assert.Equal("Test", My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzShutdownScheduler_Language", ""))
+            main = StartMain(keepSettings:=True)
+            Assert.Equal("Go", main.KryptonButton6.Text)
+            Raise(main.ContextMenuStrip2, "OnOpening", New CancelEventArgs())
+            items = main.LaguageToolStripMenuItem.DropDownItems.Cast(Of ToolStripMenuItem).ToList()
 
             Dim notices As New List(Of String)
             WithDialogs(Sub() Raise(main.LaguageToolStripMenuItem, "OnDropDownItemClicked", New ToolStripItemClickedEventArgs(items.First(Function(x) x.Text = "Broken"))), Sub(f) notices.Add(Said(f)))
