@@ -242,6 +242,7 @@ Public Class Form1Tests
         Click(form, "KryptonButton4")
         Assert.True(Info.Visible And Info.ToolStripLabel3.Visible And Info.ToolStripProgressBar3.Visible)
         Assert.False(Info.ToolStripLabel1.Visible Or Info.ToolStripLabel2.Visible Or Info.ToolStripLabel4.Visible Or Info.ToolStripLabel5.Visible Or Info.ToolStripLabel6.Visible)
+        Assert.Equal(ToolStripLayoutStyle.Flow, CType(Priv(Info, "ToolStrip1"), ToolStrip).LayoutStyle)
         Assert.Equal("Hide information window", form.ShowInformationWindowToolStripMenuItem.Text)
         form.ShowInformationWindowToolStripMenuItem.PerformClick()
         Assert.Equal("Show information window", form.ShowInformationWindowToolStripMenuItem.Text)
