@@ -26,7 +26,20 @@ Module Shutdown
         Next
         Dim line As String = "shutdown: " & action & ", delay " & delay & " s, " & If(forced, "forced", "not forced")
         Console.WriteLine(line)
-        IO.File.AppendAllText(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "stand-ins.log"), line & vbLf)
+        ' Copies started together take turns at the log, so that none writes over another's line.
+        Using log As New IO.FileStream(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "stand-ins.log"), IO.FileMode.OpenOrCreate, IO.FileAccess.Write, IO.FileShare.ReadWrite)
+            Do
+                Try
+                    log.Lock(0, 1)
+                    Exit Do
+                Catch ex As IO.IOException
+                    Threading.Thread.Sleep(10)
+                End Try
+            Loop
+            log.Seek(0, IO.SeekOrigin.End)
+            Dim bytes As Byte() = Text.Encoding.UTF8.GetBytes(line & vbLf)
+            log.Write(bytes, 0, bytes.Length)
+        End Using
         Return 0
     End Function
 
