@@ -79,8 +79,16 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Property
     End Class
 
+    ''' <summary>
+    ''' Raises Load once per form, as Windows Forms does on Windows: Mono raises it again each time it
+    ''' makes the window anew, as a change of ShowInTaskbar does. The forms' Handles Me.Load clauses
+    ''' bind to this class's Load.
+    ''' </summary>
     Public Class KryptonForm
         Inherits Form
+
+        Public Shadows Event Load As EventHandler
+        Private _loaded As Boolean
 
         ' The designers' layouts stand as drawn: the panels of header groups and their anchored
         ' children would not keep their places through a second scaling.
@@ -94,8 +102,11 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Property
 
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
-            KryptonManager.Paint(Me)
             MyBase.OnLoad(e)
+            If _loaded Then Return
+            _loaded = True
+            KryptonManager.Paint(Me)
+            RaiseEvent Load(Me, e)
         End Sub
     End Class
 

@@ -58,6 +58,10 @@ Public Class MainTests
         Assert.True(main.Scheduler_Timer.Enabled)
         Assert.False(main.Visible)
         Assert.False(main.ShowInTaskbar)
+        ' Brought back from the tray, it stays.
+        Raise(main.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        Application.DoEvents()
+        Assert.True(main.Visible)
     End Sub
 
     <Fact>
@@ -307,11 +311,17 @@ Public Class MainTests
 
     <Fact>
     Public Sub Tray_hides_brings_back_shuts_down_now_and_exits()
-        Dim main As Main = StartMain()
+        Reset()
+        My.Computer.Registry.SetValue(Key & "\AppsTo", "alpha", "")
+        Dim main As Main = StartMain(keepSettings:=True)
+        ' A change not saved yet comes back from the tray, and the stored list is not read again.
+        main.KryptonComboBox1.SelectedIndex = 2
         main.KryptonButton8.PerformClick()
         Assert.False(main.Visible Or main.ShowInTaskbar)
         Raise(main.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
         Assert.True(main.Visible And main.ShowInTaskbar)
+        Assert.Equal(2, main.KryptonComboBox1.SelectedIndex)
+        Assert.Single(main.KryptonListBox1.Items)
         main.KryptonButton8.PerformClick()
         main.MzShutdownSchedulerOptionsToolStripMenuItem.PerformClick()
         Assert.True(main.Visible)
