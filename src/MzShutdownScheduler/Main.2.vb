@@ -19,9 +19,10 @@ Partial Public Class Main
         ' Cek apakah program sudah berjalan
         If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
             ' The count includes this process, so more than one means another copy is already
-            ' running; Exit Sub stops the rest of startup from running on a closing form.
-            Me.Close()
-            Exit Sub
+            ' running. End stops this copy at once, before a closing could store the empty window's
+            ' values over the options of the copy that runs; its tray icon is hidden first, as at Exit.
+            NotifyIcon1.Visible = False
+            End
         End If
 
         ' Load Language

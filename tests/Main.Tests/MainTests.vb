@@ -24,8 +24,11 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub A_second_copy_closes_at_once()
+    Public Sub A_second_copy_closes_at_once_and_leaves_the_stored_options()
         Reset()
+        My.Computer.Registry.SetValue(Key, "S_Method", 2, Microsoft.Win32.RegistryValueKind.DWord)
+        My.Computer.Registry.SetValue(Key, "Cpu_Level", 42, Microsoft.Win32.RegistryValueKind.DWord)
+        Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzShutdownScheduler").Flush()
         ' Started as the README starts it, through stubs/run.sh.
         Dim start As New ProcessStartInfo("bash", "../../../../../stubs/run.sh MzShutdownScheduler.exe") With {.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .UseShellExecute = False}
         Dim first As Process = Process.Start(start)
@@ -35,6 +38,9 @@ Public Class MainTests
             second = Process.Start(start)
             Assert.True(second.WaitForExit(30000))
             Assert.False(first.HasExited)
+            ' What the copies stored, read from Mono's registry file.
+            Dim stored As XElement = XElement.Load(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".mono/registry/CurrentUser/software/gartalin ultimate tools/mzshutdownscheduler/values.xml"))
+            Assert.Equal({"2", "42"}, {"S_Method", "Cpu_Level"}.Select(Function(name) stored.Elements("value").Single(Function(v) v.Attribute("name").Value = name).Value))
         Finally
             first.Kill()
             If second IsNot Nothing AndAlso Not second.HasExited Then second.Kill()
