@@ -7,6 +7,7 @@ Public Class Add_Pro
     ''' </summary>
     Private Sub mE_Shown() Handles Me.Shown
         Me.ImageList1.Images.Clear()
+        Me.ListView1.Items.Clear()
         Dim je As Integer = 0
 
         For Each proces As Process In Diagnostics.Process.GetProcesses()

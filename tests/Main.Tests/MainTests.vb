@@ -139,6 +139,10 @@ Public Class MainTests
                     End Sub)
         Assert.Equal({"The process has been added to the list."}, notices)
         Assert.Equal({running}, main.KryptonListBox1.Items.Cast(Of KryptonListItem).Select(Function(x) x.ShortText))
+        ' Opened again, it lists each process once.
+        Dim rows As Integer
+        WithDialogs(Sub() main.KryptonButton2.PerformClick(), Sub(f) rows = My.MyProject.Forms.Add_Pro.ListView1.Items.Cast(Of ListViewItem).Count(Function(row) row.Text = running))
+        Assert.Equal(Process.GetProcessesByName(running).Length, rows)
 
         main.KryptonCheckBox1.Checked = True
         main.KryptonButton6.PerformClick()
