@@ -5,6 +5,9 @@ Public Class CountDown
     ''' Label visibility follows Main's checkboxes only once the schedule has started.
     ''' </summary>
     Private Sub Me_Loading() Handles MyBase.Load
+        ' The global options, as stored, or as the options window open at the time shows them.
+        If Opts.Visible Then Opts.Apply_CountDown() Else Opts.Opts_Load()
+
         If Main.Schedule_Started Then
             If Main.KryptonCheckBox1.Checked Then
                 ToolStripLabel1.Visible = True

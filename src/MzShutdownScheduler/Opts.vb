@@ -5,7 +5,8 @@ Public Class Opts
 
     ''' <summary>
     ''' Reads the stored global options into the controls and applies them to the countdown window.
-    ''' It runs at each showing as well, so options closed without saving come back as stored.
+    ''' It runs at each showing as well, so options closed without saving come back as stored, and
+    ''' for each new countdown window while this window is closed.
     ''' </summary>
     Public Sub Opts_Load() Handles Me.Shown
         KryptonCheckBox3.Checked = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "MzShutdownScheduler", Nothing) IsNot Nothing
@@ -21,7 +22,14 @@ Public Class Opts
             Case 2 : KryptonRadioButton3.Checked = True
             Case Else : KryptonRadioButton4.Checked = True
         End Select
+        Apply_CountDown()
+    End Sub
 
+    ''' <summary>
+    ''' Applies the options these controls show to the countdown window; a new countdown window shown
+    ''' from here takes them without their being read again.
+    ''' </summary>
+    Public Sub Apply_CountDown()
         CountDown.Opacity = KryptonNumericUpDown1.Value / 100
         CountDown.Text = KryptonTextBox1.Text
         CountDown.TopMost = KryptonCheckBox1.Checked

@@ -369,10 +369,28 @@ Public Class MainTests
                         End If
                     End Sub)
         Assert.Equal({"The options have been saved."}, notices)
-        Assert.Equal(0.5, My.MyProject.Forms.CountDown.Opacity, 2)
-        Assert.Equal("Left", My.MyProject.Forms.CountDown.Text)
-        Assert.Equal(ToolStripLayoutStyle.Flow, My.MyProject.Forms.CountDown.ToolStrip1.LayoutStyle)
-        Assert.True(My.MyProject.Forms.CountDown.TopMost)
+        For round As Integer = 1 To 2
+            Assert.Equal(0.5, My.MyProject.Forms.CountDown.Opacity, 2)
+            Assert.Equal("Left", My.MyProject.Forms.CountDown.Text)
+            Assert.Equal(ToolStripLayoutStyle.Flow, My.MyProject.Forms.CountDown.ToolStrip1.LayoutStyle)
+            Assert.True(My.MyProject.Forms.CountDown.TopMost)
+            ' Closed with its close box, the countdown window opened again shows them as well.
+            main.KryptonButton10.PerformClick()
+            My.MyProject.Forms.CountDown.Close()
+            main.ShowCountdownWindowToolStripMenuItem.PerformClick()
+        Next
+        ' A new countdown window shown from the options window leaves the changes not saved yet.
+        My.MyProject.Forms.CountDown.Close()
+        Dim opacity As Decimal
+        WithDialogs(Sub() main.GlobalOptionsToolStripMenuItem.PerformClick(),
+                    Sub(f)
+                        If f Is My.MyProject.Forms.Opts Then
+                            My.MyProject.Forms.Opts.KryptonNumericUpDown1.Value = 30
+                            My.MyProject.Forms.Opts.KryptonButton3.PerformClick()
+                            opacity = My.MyProject.Forms.Opts.KryptonNumericUpDown1.Value
+                        End If
+                    End Sub)
+        Assert.Equal(30D, opacity)
         Assert.Equal(50, My.Computer.Registry.GetValue(Key, "Opt_Opacity", 0))
         Assert.Equal("""" & Application.ExecutablePath & """", My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "MzShutdownScheduler", ""))
     End Sub
