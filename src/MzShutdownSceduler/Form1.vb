@@ -76,9 +76,13 @@ Partial Public Class Form1
         For Each Process As Process In Process.GetProcesses
             If Process.ProcessName = "MzShutdownScheduler" Then
                 ' True only once Counter is already 1, which is the second process with this name.
+                ' End stops this copy after its notice, before a closing could store the empty
+                ' window's values over the options of the copy that runs. End disposes nothing, so
+                ' the window goes first, with the notice it owns.
                 If Counter + 1 > 1 Then
                     MsgBox("Gartalin Shutdown Scheduler is currently running.", MsgBoxStyle.Information, "Gartalin Shutdown Scheduler")
-                    Me.Close()
+                    Me.Dispose()
+                    End
                 End If
                 Counter = Counter + 1
             End If

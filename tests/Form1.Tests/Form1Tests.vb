@@ -44,22 +44,21 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub A_second_copy_says_it_is_running_and_closes()
+    Public Sub A_second_copy_says_it_is_running_and_ends_leaving_the_stored_options()
         StartForm1().Dispose()
-        ' Two copies started as the README starts them, in the background: Mono would name a child
-        ' of this process after the command that started it. The second copy waits on its notice.
+        My.Computer.Registry.SetValue(Key, "ComboSel", 2, Microsoft.Win32.RegistryValueKind.DWord)
+        Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzShutdownSch").Flush()
+        Dim first As Process = Process.Start("bash", "../../../../../stubs/run.sh MzShutdownScheduler.exe")
         Try
-            For i As Integer = 1 To 2
-                Process.Start("bash", "-c ""../../../../../stubs/run.sh MzShutdownScheduler.exe &""").WaitForExit()
-                Threading.Thread.Sleep(5000)
-            Next
-            Dim notices As New List(Of String)
-            Dim form As Form1 = My.MyProject.Forms.Form1
-            WithDialogs(Sub() form.Show(), Sub(f) If f IsNot form Then notices.Add(Said(f)))
-            Application.DoEvents()
-            Assert.Equal({"Gartalin Shutdown Scheduler is currently running."}, notices)
-            Assert.True(form.IsDisposed)
+            Threading.Thread.Sleep(5000)
+            ' The second copy, on a screen of its own, where its notice is answered with the Enter key.
+            Dim second As Process = Process.Start("xvfb-run", "-a bash -c '../../../../../stubs/run.sh MzShutdownScheduler.exe & timeout 30 xdotool search --sync --onlyvisible --name ""^Gartalin Shutdown Scheduler$"" windowfocus --sync key Return; wait $!'")
+            Assert.True(second.WaitForExit(40000))
+            Assert.Equal(0, second.ExitCode)
+            Dim stored As XElement = XElement.Load(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".mono/registry/CurrentUser/software/gartalin ultimate tools/mzshutdownsch/values.xml"))
+            Assert.Equal("2", stored.Elements("value").Single(Function(v) v.Attribute("name").Value = "ComboSel").Value)
         Finally
+            first.Kill()
             For Each copy As Process In Process.GetProcessesByName("MzShutdownScheduler")
                 copy.Kill()
             Next
