@@ -37,6 +37,11 @@ Partial Public Class Form1
         End If
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzShutdownSch", "ShutdownIn", NumericUpDown6.Value, Microsoft.Win32.RegistryValueKind.DWord)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzShutdownSch", "ShutdownPost", NumericUpDown7.Value, Microsoft.Win32.RegistryValueKind.DWord)
+        If Kryptoncheckbox7.Checked = True Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzShutdownSch", "ShutdownPostCheck", 1, Microsoft.Win32.RegistryValueKind.DWord)
+        Else
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzShutdownSch", "ShutdownPostCheck", 0, Microsoft.Win32.RegistryValueKind.DWord)
+        End If
 
         If Kryptoncheckbox10.Checked = True Then
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzShutdownSch", "ForceShutdown", 1, Microsoft.Win32.RegistryValueKind.DWord)

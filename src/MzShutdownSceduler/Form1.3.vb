@@ -10,7 +10,7 @@ Namespace MzShutdownSceduler
 Partial Public Class Form1
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Private PlSound As String
+    Private PlSound As String = ""
     Private PerfCount As New System.Diagnostics.PerformanceCounter("Processor", "% Processor Time", "_Total")
     Private perfCount2 As New System.Diagnostics.PerformanceCounter("Network Interface", "Bytes Received/sec", "MS TCP Loopback interface")
     ' Each condition has an enable flag and a met flag; the counters count consecutive low ticks,

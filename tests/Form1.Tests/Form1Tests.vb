@@ -74,13 +74,16 @@ Public Class Form1Tests
         form.Kryptoncheckbox9.Checked = True
         form.NumericUpDown8.Value = 900
         form.Kryptoncheckbox10.Checked = True
+        form.Kryptoncheckbox7.Checked = True
+        ' Play a sound, with no sound picked.
+        form.Kryptoncheckbox4.Checked = True
         form.Kryptoncheckbox6.Checked = True
         form.Kryptontextbox6.Text = "Bye"
         form.Close()
-        For Each pair In {("ComboSel", 3), ("OnCpuUsage", 1), ("CpuTime", 40), ("OnFreeRam", 0), ("OnNetwork", 1), ("NetworkTime", 900), ("ForceShutdown", 1), ("Beep", 0), ("DispMSG", 1)}
+        For Each pair In {("ComboSel", 3), ("OnCpuUsage", 1), ("CpuTime", 40), ("OnFreeRam", 0), ("OnNetwork", 1), ("NetworkTime", 900), ("ForceShutdown", 1), ("ShutdownPostCheck", 1), ("Beep", 1), ("DispMSG", 1)}
             Assert.Equal(pair.Item2, My.Computer.Registry.GetValue(Key, pair.Item1, -1))
         Next
-        Assert.Equal("Bye", My.Computer.Registry.GetValue(Key, "MSGTitle", ""))
+        Assert.Equal({"", "Bye"}, {My.Computer.Registry.GetValue(Key, "SoundFile", Nothing), My.Computer.Registry.GetValue(Key, "MSGTitle", "")})
 
         form = StartForm1()
         Dim icon As NotifyIcon = form.NotifyIcon1
