@@ -239,13 +239,13 @@ Partial Public Class Form1
         If timeshut = True Then
             If est = False Then
                 ' The count is in milliseconds and grows by 1000 per tick. Dividing by 60000 gives
-                ' minutes, so with NumericUpDown6 = 5 and count = 120000 this shows 3 min.
-                Form2.ToolStripLabel1.Text = "Estimated time: " & Int(NumericUpDown6.Value - (count / 60000)) & "min"
+                ' minutes, rounded up, so with NumericUpDown6 = 5 and count = 120000 this shows 3 min.
+                Form2.ToolStripLabel1.Text = "Estimated time: " & Math.Ceiling(NumericUpDown6.Value - (count / 60000)) & "min"
                 ' Clamped to 0 because a progress bar value below its Minimum throws.
-                If Int(Form2.ToolStripProgressBar1.Maximum - (count / 60000)) <= 0 Then
+                If Math.Ceiling(Form2.ToolStripProgressBar1.Maximum - (count / 60000)) <= 0 Then
                     Form2.ToolStripProgressBar1.Value = 0
                 Else
-                    Form2.ToolStripProgressBar1.Value = Int(Form2.ToolStripProgressBar1.Maximum - (count / 60000))
+                    Form2.ToolStripProgressBar1.Value = Math.Ceiling(Form2.ToolStripProgressBar1.Maximum - (count / 60000))
                 End If
                 If Form2.ToolStripProgressBar1.Value <= 0 Then
                     est = True

@@ -161,8 +161,11 @@ Public Class Form1Tests
         form.Kryptoncheckbox5.Checked = True
         form.NumericUpDown6.Value = 2
         Click(form, "KryptonButton2")
+        ' The minutes left are rounded up, and met after two minutes.
+        Tick(form)
+        Assert.Equal("Estimated time: 2min", Info.ToolStripLabel1.Text)
         Assert.Equal(2, Info.ToolStripProgressBar1.Value)
-        Tick(form, 60)
+        Tick(form, 118)
         Assert.Equal("Estimated time: 1min", Info.ToolStripLabel1.Text)
         Assert.False(File.Exists(LogPath))
         Tick(form)
