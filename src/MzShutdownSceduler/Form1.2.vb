@@ -391,6 +391,9 @@ Partial Public Class Form1
         ' Each condition has an enable flag and a met flag, and start sets the met flag of every
         ' disabled condition to True. So this test waits only on the enabled ones.
         If ram1 = True And cpu1 = True And progfor = True And est = True And net1 = True And daytime1 = True Then
+            ' The timer stops first, so that this block runs once per start, also while the
+            ' message below waits for the user.
+            Timer1.Stop()
             If Kryptoncheckbox4.Checked = True Then
                 Try
                     My.Computer.Audio.Play(PlSound)
@@ -409,7 +412,6 @@ Partial Public Class Form1
                 ' The message box is modal, so shutdown waits until the user presses OK.
                 MsgBox(Kryptontextbox7.Text, vbCritical, Kryptontextbox6.Text)
             End If
-            ' The shutdown method also stops the schedule, so this block runs once per start.
             shutdownmethod()
         End If
     End Sub

@@ -209,7 +209,15 @@ Public Class Form1Tests
         form.NumericUpDown7.Value = 30
         form.Kryptoncheckbox10.Checked = True
         form.Kryptoncheckbox5.Checked = True
-        WithDialogs(Sub() Click(form, "KryptonButton2"), Sub(f) File.AppendAllText(LogPath, "message: " & Said(f) & vbLf))
+        WithDialogs(Sub() Click(form, "KryptonButton2"),
+                    Sub(f)
+                        File.AppendAllText(LogPath, "message: " & Said(f) & vbLf)
+                        ' The message stays open for a second and a half, as the program goes on.
+                        For i As Integer = 1 To 15
+                            Threading.Thread.Sleep(100)
+                            Application.DoEvents()
+                        Next
+                    End Sub)
         Assert.Equal({"program first", "program second", "message: " & form.Kryptontextbox7.Text, "shutdown: restart, delay 30 s, forced"}, LogLines(4))
         Assert.True(form.Kryptoncheckbox4.Checked)
         Assert.True(CType(Priv(form, "KryptonButton2"), Button).Enabled)
