@@ -95,9 +95,6 @@ Partial Public Class Form1
     Private Sub kryptonbutton3_StopSch() Handles KryptonButton3.Click
         KryptonButton3.Enabled = False
         KryptonButton2.Enabled = True
-        ' Both performance counters are closed here and are needed again on the next start.
-        PerfCount.Close()
-        perfCount2.Close()
         ' The options group is unlocked only after the schedule stops, so settings cannot change
         ' while it runs.
         GroupBox1.Enabled = True

@@ -244,6 +244,15 @@ Public Class Form1Tests
         Assert.Equal("Abort schedule", form.AbortScheduleToolStripMenuItem.Text)
         form.AbortScheduleToolStripMenuItem.PerformClick()
         Assert.False(CType(Priv(form, "Timer1"), Timer).Enabled)
+
+        ' Started again after each Stop, the processor condition reads its counter each time.
+        form.Kryptoncheckbox2.Checked = True
+        For i As Integer = 1 To 8
+            Click(form, "KryptonButton2")
+            Click(form, "KryptonButton3")
+            Threading.Thread.Sleep(100)
+            Application.DoEvents()
+        Next
     End Sub
 
     <Fact>
