@@ -153,6 +153,24 @@ Public Class Form2
     End Sub
 
     ''' <summary>
+    ''' A close by the user, from the close box or the tray item, only hides the window, which keeps
+    ''' the maxima Form1 gave its bars.
+    ''' </summary>
+    Private Sub Me_Closing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the Form1 menu item in step with the window, however it is shown or hidden.
+    ''' </summary>
+    Private Sub Me_VisibleChanged() Handles Me.VisibleChanged
+        Form1.ShowInformationWindowToolStripMenuItem.Text = If(Me.Visible, "Hide information window", "Show information window")
+    End Sub
+
+    ''' <summary>
     ''' Resets the menu text so the next click shows the window again.
     ''' </summary>
     Private Sub ONCLOSE() Handles Me.FormClosed

@@ -266,10 +266,22 @@ Public Class Form1Tests
         Assert.False(Info.ToolStripLabel1.Visible Or Info.ToolStripLabel2.Visible Or Info.ToolStripLabel4.Visible Or Info.ToolStripLabel5.Visible Or Info.ToolStripLabel6.Visible)
         Assert.Equal(ToolStripLayoutStyle.Flow, CType(Priv(Info, "ToolStrip1"), ToolStrip).LayoutStyle)
         Assert.Equal("Hide information window", form.ShowInformationWindowToolStripMenuItem.Text)
+        Dim window As Form2 = Info
         form.ShowInformationWindowToolStripMenuItem.PerformClick()
         Assert.Equal("Show information window", form.ShowInformationWindowToolStripMenuItem.Text)
         form.ShowInformationWindowToolStripMenuItem.PerformClick()
         Assert.True(Info.Visible)
+        Assert.Equal("Hide information window", form.ShowInformationWindowToolStripMenuItem.Text)
+        ' Its close box and Stop hide it too: the window stays, with the maxima Form1 gave its bars.
+        Info.Close()
+        Assert.Equal("Show information window", form.ShowInformationWindowToolStripMenuItem.Text)
+        form.Kryptoncheckbox5.Checked = True
+        form.NumericUpDown6.Value = 2
+        Click(form, "KryptonButton2")
+        Click(form, "KryptonButton4")
+        Click(form, "KryptonButton3")
+        Assert.Equal("Show information window", form.ShowInformationWindowToolStripMenuItem.Text)
+        Assert.Same(window, Info)
     End Sub
 
     <Fact>
