@@ -86,9 +86,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub kryptonbutton6_Minimize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton6.Click
-        ' The window is hidden and removed from the taskbar, leaving only the tray icon.
-        Me.Hide()
+        ' The window is removed from the taskbar and hidden, leaving only the tray icon.
         Me.ShowInTaskbar = False
+        Me.Hide()
         ReduceMemory()
     End Sub
 

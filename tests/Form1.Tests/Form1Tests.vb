@@ -355,6 +355,8 @@ Public Class Form1Tests
         Assert.False(form.Visible Or form.ShowInTaskbar)
         Raise(form.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
         Assert.True(form.Visible)
+        ' The trip through the tray does not load the window again.
+        Assert.Equal(4, form.ComboBox1.Items.Count)
         form.ShutdownToolStripMenuItem.PerformClick()
         form.RestartToolStripMenuItem.PerformClick()
         form.StandByToolStripMenuItem.PerformClick()
