@@ -131,9 +131,8 @@ Partial Public Class Form1
 
         dir = Environment.SystemDirectory
         ' Keeps the first 11 characters of the system directory. For C:\Windows\System32 that is
-        ' C:\Windows\, so the dialog starts in C:\Windows\media. A system directory shorter than
-        ' 11 characters makes Remove throw here.
-        dir = dir.Remove(11)
+        ' C:\Windows\, so the dialog starts in C:\Windows\media. A shorter one is kept whole.
+        dir = Strings.Left(dir, 11)
         dir &= "media"
         OpenFileDialog2.Title = "Select sound file..."
         OpenFileDialog2.InitialDirectory = dir

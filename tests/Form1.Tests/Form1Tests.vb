@@ -190,10 +190,15 @@ Public Class Form1Tests
         Dim form As Form1 = StartForm1()
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
+        Dim bell As String = Path.Combine(folder, "bell.wav")
         form.Kryptoncheckbox4.Checked = True
-        File.WriteAllBytes(Path.Combine(folder, "bell.wav"), New Byte() {82, 73, 70, 70, 36, 0, 0, 0, 87, 65, 86, 69, 102, 109, 116, 32, 16, 0, 0, 0, 1, 0, 1, 0, 64, 31, 0, 0, 64, 31, 0, 0, 1, 0, 8, 0, 100, 97, 116, 97, 0, 0, 0, 0})
-        form.OpenFileDialog2.FileName = Path.Combine(folder, "bell.wav")
-        Raise(form.OpenFileDialog2, "OnFileOk", New CancelEventArgs())
+        File.WriteAllBytes(bell, New Byte() {82, 73, 70, 70, 36, 0, 0, 0, 87, 65, 86, 69, 102, 109, 116, 32, 16, 0, 0, 0, 1, 0, 1, 0, 64, 31, 0, 0, 64, 31, 0, 0, 1, 0, 8, 0, 100, 97, 116, 97, 0, 0, 0, 0})
+        ' Picked in the dialog of Sound..., as a user does.
+        WithDialogs(Sub() form.KryptonButton1.PerformClick(),
+                    Sub(f)
+                        f.ActiveControl.Text = bell
+                        CType(f.AcceptButton, Button).PerformClick()
+                    End Sub)
         form.Kryptoncheckbox8.Checked = True
         For Each name As String In {"first", "second"}
             Dim program As String = Path.Combine(folder, name)
@@ -221,6 +226,8 @@ Public Class Form1Tests
         Assert.Equal({"program first", "program second", "message: " & form.Kryptontextbox7.Text, "shutdown: restart, delay 30 s, forced"}, LogLines(4))
         Assert.True(form.Kryptoncheckbox4.Checked)
         Assert.True(CType(Priv(form, "KryptonButton2"), Button).Enabled)
+        form.Close()
+        Assert.Equal(bell, My.Computer.Registry.GetValue(Key, "SoundFile", ""))
         Directory.Delete(folder, True)
     End Sub
 
