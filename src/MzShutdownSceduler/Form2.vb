@@ -119,8 +119,8 @@ Public Class Form2
         End If
 
         nn = CInt(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzShutdownSch", "DayTime", 0))
-        ' Only 1 changes this label; any other value leaves it as it was.
-        If nn = 1 Then ToolStripLabel6.Visible = True
+        ' Only 1 shows this label; any other value hides it.
+        ToolStripLabel6.Visible = (nn = 1)
 
         ' Runs after the registry settings so that an item turned off on Form1 stays hidden
         ' whatever its registry mode says.
@@ -164,9 +164,11 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Keeps the Form1 menu item in step with the window, however it is shown or hidden.
+    ''' Each showing reads the stored choices and the checked conditions again, as a new window
+    ''' does, and the Form1 menu item keeps in step with the window, however it is shown or hidden.
     ''' </summary>
     Private Sub Me_VisibleChanged() Handles Me.VisibleChanged
+        If Me.Visible Then Form2_Load()
         Form1.ShowInformationWindowToolStripMenuItem.Text = If(Me.Visible, "Hide information window", "Show information window")
     End Sub
 

@@ -286,6 +286,8 @@ Public Class Form1Tests
         form.NumericUpDown6.Value = 2
         Click(form, "KryptonButton2")
         Click(form, "KryptonButton4")
+        ' Shown again, it shows the conditions checked now.
+        Assert.True(Info.ToolStripLabel1.Visible)
         Click(form, "KryptonButton3")
         Assert.Equal("Show information window", form.ShowInformationWindowToolStripMenuItem.Text)
         Assert.Same(window, Info)
@@ -295,6 +297,12 @@ Public Class Form1Tests
     Public Sub Form3_stores_the_choices_that_Form2_reads()
         Dim form As Form1 = StartForm1()
         form.Kryptoncheckbox3.Checked = True
+        form.KryptonCheckBox11.Checked = True
+        ' Shown before the choices change, with DayTime not 1: no days label.
+        Info.Show()
+        Assert.True(Info.ToolStripLabel2.Visible)
+        Assert.False(Info.ToolStripLabel6.Visible)
+        Info.Close()
         Click(form, "KryptonButton5")
         Dim options As Form3 = My.MyProject.Forms.Form3
         Assert.Equal("Hide info. window options", form.ShowInfoWindowOptionsToolStripMenuItem.Text)
@@ -303,6 +311,7 @@ Public Class Form1Tests
         options.NumericUpDown1.Value = 60
         options.TextBox1.Text = "Left"
         options.ComboBox5.SelectedIndex = 2
+        options.CheckBox2.Checked = True
         options.Button1.PerformClick()
         Assert.Equal("Show info. window options", form.ShowInfoWindowOptionsToolStripMenuItem.Text)
 
@@ -311,7 +320,7 @@ Public Class Form1Tests
         My.MyProject.Forms.Form3.Button2.PerformClick()
         Info.Show()
         Assert.False(Info.ToolStripLabel2.Visible)
-        Assert.True(Info.ToolStripProgressBar2.Visible And Info.TopMost)
+        Assert.True(Info.ToolStripProgressBar2.Visible And Info.TopMost And Info.ToolStripLabel6.Visible)
         Assert.Equal(0.6, Info.Opacity, 2)
         Assert.Equal("Left", Info.Text)
     End Sub
