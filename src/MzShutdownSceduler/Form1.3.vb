@@ -121,7 +121,7 @@ Partial Public Class Form1
 
         PlSound = OpenFileDialog2.FileName
 
-        My.Computer.Registry.CurrentUser.SetValue("\Software\Gartalin Ultimate Tools\MzShutdownSch\SoundFile", PlSound)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzShutdownSch", "SoundFile", PlSound)
 
     End Sub
 

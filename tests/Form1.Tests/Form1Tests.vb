@@ -199,6 +199,8 @@ Public Class Form1Tests
                         f.ActiveControl.Text = bell
                         CType(f.AcceptButton, Button).PerformClick()
                     End Sub)
+        ' Stored under the program's key as soon as it is picked.
+        Assert.Equal(bell, My.Computer.Registry.GetValue(Key, "SoundFile", ""))
         form.Kryptoncheckbox8.Checked = True
         For Each name As String In {"first", "second"}
             Dim program As String = Path.Combine(folder, name)
@@ -237,7 +239,7 @@ Public Class Form1Tests
         form.Kryptoncheckbox5.Checked = True
         form.NumericUpDown6.Value = 2
         Click(form, "KryptonButton2")
-        Tick(form, 30)
+        Tick(form, 90)
         Click(form, "KryptonButton3")
         Assert.False(CType(Priv(form, "Timer1"), Timer).Enabled Or Info.Visible)
         Assert.True(form.GroupBox1.Enabled)
