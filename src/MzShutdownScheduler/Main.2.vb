@@ -26,9 +26,10 @@ Partial Public Class Main
         End If
 
         ' Load Language
-        _Language_ = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzShutdownScheduler_Language", "English")
+        _Language_ = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzShutdownScheduler_Language", "English"), "English")
 
-        ' GetValue returns "English" when no language has been stored.
+        ' GetValue returns "English" when no language has been stored, and Nothing when the key
+        ' itself is missing, as on the first run; If turns that into "English" as well.
         Load_Translation(_Language_)
 
         ' Lock another button

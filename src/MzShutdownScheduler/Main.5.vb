@@ -30,9 +30,9 @@ Partial Public Class Main
 
     Private Sub LanToolStripMenuItem_Click(ByVal sender As ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles LaguageToolStripMenuItem.DropDownItemClicked
 
-        ' The clicked item's text is used as the key into DropDownItems. The match against the
-        ' case labels below is on exact text, so renaming a menu item stops its case from running.
-        Select Case sender.DropDownItems.Item(e.ClickedItem.Text).Text
+        ' The match against the case labels below is on the clicked item's exact text, so renaming
+        ' a menu item stops its case from running.
+        Select Case e.ClickedItem.Text
             Case Is = "Greek"
                 ' Settings are saved before the log line is written, so the choice is kept even if
                 ' the log write then fails.
@@ -64,7 +64,7 @@ Partial Public Class Main
     
         ' Cases 0, 5, 6 and 7 all set ProfessionalSystem, so they look the same. They differ only
         ' in the stored number and the log message.
-        Select Case sender.DropDownItems.Item(e.ClickedItem.Text).Text
+        Select Case e.ClickedItem.Text
 
             Case Is = "Professional System"
                 My.Settings.Theme = 0

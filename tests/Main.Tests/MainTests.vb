@@ -237,7 +237,8 @@ Public Class MainTests
         Assert.False(File.Exists(LogPath))
         main.KryptonButton7.PerformClick()
 
-        main.KryptonDateTimePicker2.Value = Date.Now.AddSeconds(-1)
+        ' Passed earlier today, with more minutes and seconds than now, as 10:50:30 is at 11:10:00.
+        main.KryptonDateTimePicker2.Value = Date.Today.AddSeconds(Math.Max(0, Date.Now.Hour * 3600 - 1))
         main.KryptonButton6.PerformClick()
         Tick(main)
         Assert.Equal("Remaining Time: Ready", My.MyProject.Forms.CountDown.ToolStripLabel5.Text)
