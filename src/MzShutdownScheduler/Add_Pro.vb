@@ -16,7 +16,10 @@ Public Class Add_Pro
                 ' image.
                 Dim row As ListViewItem = Me.ListView1.Items.Add(proces.ProcessName)
                 row.SubItems.Add(proces.MainModule.FileVersionInfo.FileDescription)
-                Me.ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon(proces.MainModule.FileVersionInfo.FileName))
+                ' The image list keeps a copy of the icon, so the extracted one is released here.
+                Using ico As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(proces.MainModule.FileVersionInfo.FileName)
+                    Me.ImageList1.Images.Add(ico)
+                End Using
                 row.ImageIndex = je
                 je += 1
             Catch

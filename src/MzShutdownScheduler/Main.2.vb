@@ -163,25 +163,29 @@ Partial Public Class Main
         Try
             ' Program names are stored as value names, not value data, and the key is opened
             ' read-only.
-            For Each AppsTo In My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzShutdownScheduler\AppsTo", False).GetValueNames
+            Using AppsKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzShutdownScheduler\AppsTo", False)
+                For Each AppsTo In AppsKey.GetValueNames
 
-                Dim app_item As New KryptonListItem
-                app_item.ShortText = AppsTo
-                KryptonListBox1.Items.Add(app_item)
+                    Dim app_item As New KryptonListItem
+                    app_item.ShortText = AppsTo
+                    KryptonListBox1.Items.Add(app_item)
 
-            Next
+                Next
+            End Using
 
         Catch
         End Try
 
         Try
             ' This S_Apps is a subkey, separate from the S_Apps flag value read above.
-            For Each AppsTo In My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzShutdownScheduler\S_Apps", False).GetValueNames
+            Using AppsKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzShutdownScheduler\S_Apps", False)
+                For Each AppsTo In AppsKey.GetValueNames
 
-                Dim app_item As New KryptonListItem
-                app_item.ShortText = AppsTo
-                KryptonListBox2.Items.Add(app_item)
-            Next
+                    Dim app_item As New KryptonListItem
+                    app_item.ShortText = AppsTo
+                    KryptonListBox2.Items.Add(app_item)
+                Next
+            End Using
 
         Catch
         End Try

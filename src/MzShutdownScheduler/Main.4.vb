@@ -180,9 +180,12 @@ Retry:
         Try
             For Each LanFile As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\Languages", FileIO.SearchOption.SearchTopLevelOnly, "*.xml")
                 ' This reuses the shared xmlDoc, so afterwards it holds the last scanned file, not
-                ' the active language.
-                xmlDoc.Load(LanFile)
-                If xmlDoc.SelectNodes("MzUltimateTools/MzShutdownScheduler").Count = 1 Then LaguageToolStripMenuItem.DropDownItems.Add(My.Computer.FileSystem.GetFileInfo(LanFile).Name.Replace(".xml", ""))
+                ' the active language. A file that cannot be read is left out, and the rest listed.
+                Try
+                    xmlDoc.Load(LanFile)
+                    If xmlDoc.SelectNodes("MzUltimateTools/MzShutdownScheduler").Count = 1 Then LaguageToolStripMenuItem.DropDownItems.Add(My.Computer.FileSystem.GetFileInfo(LanFile).Name.Replace(".xml", ""))
+                Catch
+                End Try
             Next
         Catch
         End Try
@@ -348,7 +351,9 @@ Retry:
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         ' Each tick asks Windows to trim this process's working set. Trimmed pages fault back in
         ' when used, so frequent ticks cost more than they save.
-        EmptyWorkingSet(CInt(Process.GetCurrentProcess.Handle))
+        Using this_process As Process = Process.GetCurrentProcess
+            EmptyWorkingSet(this_process.Handle)
+        End Using
     End Sub
 
 End Class

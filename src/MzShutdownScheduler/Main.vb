@@ -45,7 +45,7 @@ Partial Public Class Main
     ''' failure code so Marshal.GetLastWin32Error can read it right after a zero return.
     ''' </summary>
     <DllImport("psapi", SetLastError:=True)> _
-    Private Shared Function EmptyWorkingSet(ByVal hProcess As Integer) As Integer
+    Private Shared Function EmptyWorkingSet(ByVal hProcess As IntPtr) As Integer
     End Function
     Public _Language_ As String
     ''' <summary>
