@@ -2,13 +2,13 @@ Namespace MzShutdownScheduler
 Public Class Add_Pro
 
     ''' <summary>
-    ''' je advances only after an icon is added, so it always equals that icon's index in
+    ''' icon_index advances only after an icon is added, so it always equals that icon's index in
     ''' ImageList1.
     ''' </summary>
-    Private Sub mE_Shown() Handles Me.Shown
+    Private Sub Me_Shown() Handles Me.Shown
         Me.ImageList1.Images.Clear()
         Me.ListView1.Items.Clear()
-        Dim je As Integer = 0
+        Dim icon_index As Integer = 0
 
         For Each proces As Process In Diagnostics.Process.GetProcesses()
             Try
@@ -20,8 +20,8 @@ Public Class Add_Pro
                 Using ico As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(proces.MainModule.FileVersionInfo.FileName)
                     Me.ImageList1.Images.Add(ico)
                 End Using
-                row.ImageIndex = je
-                je += 1
+                row.ImageIndex = icon_index
+                icon_index += 1
             Catch
             End Try
         Next proces

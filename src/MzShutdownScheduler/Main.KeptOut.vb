@@ -19,7 +19,7 @@ Partial Public Class Main
     ''' The enabled state is only updated while TextBox9 is empty. When it holds text, neither
     ''' branch runs and the menu item keeps whatever state it had before.
     ''' </summary>
-    Private Sub ContextMenuStrip1_Opening() Handles ContextMenuStrip2.Opening
+    Private Sub ContextMenuStrip2_Opening() Handles ContextMenuStrip2.Opening
         If File.Exists(ApplicationPath & "\Logs\Log.mzschedulerlog") AndAlso TextBox9.Text = "" Then
             ShowLogsToolStripMenuItem.Enabled = True
         ElseIf Not File.Exists(ApplicationPath & "\Logs\Log.mzschedulerlog") AndAlso TextBox9.Text = "" Then

@@ -8,12 +8,12 @@ Partial Public Class Main
 
     Public Sub Load_Translation(ByVal Language As String)
         ' Counts failed load attempts and drives the English fallback in the Catch block.
-        Dim _fallingc As Integer = 0
+        Dim failed_loads As Integer = 0
 Retry:
         Try
             ' Count 2 means English has also failed after a fallback, so give up and close the
             ' form instead of retrying again.
-            If _fallingc = 2 Then
+            If failed_loads = 2 Then
                 KryptonMessageBox.Show("Fatal error while loading language file (" & Language & ")", "Gartalin Shutdown Scheduler", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.Close()
                 Exit Sub
@@ -120,15 +120,15 @@ Retry:
             ' The first failure shows a notice and retries in English. A failing English file
             ' raises the count to 2 with no second notice, and the check at Retry then shows the
             ' fatal message.
-            If _fallingc = 0 Then
+            If failed_loads = 0 Then
                 KryptonMessageBox.Show("An error has occurred, while loading the language file. The default language file (English) will be loaded.", "Gartalin Shutdown Scheduler", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             Language = "English"
-            _fallingc += 1
+            failed_loads += 1
             GoTo Retry
         End Try
     End Sub
-    Private Sub contex2_show() Handles ContextMenuStrip1.Opening
+    Private Sub ContextMenuStrip1_Opening() Handles ContextMenuStrip1.Opening
         ' Abort is offered only while a schedule is running.
         If Schedule_Started = True Then
             AbortScheduleToolStripMenuItem.Enabled = True
@@ -174,7 +174,7 @@ Retry:
     ''' if it holds exactly one MzUltimateTools/MzShutdownScheduler node, and its entry text is the
     ''' file name without ".xml", which Load_Translation turns back into the path.
     ''' </summary>
-    Private Sub ContextMenuStrip1_Opening() Handles ContextMenuStrip2.Opening
+    Private Sub ContextMenuStrip2_Opening() Handles ContextMenuStrip2.Opening
         'Fill Laguage Combo List
         LaguageToolStripMenuItem.DropDownItems.Clear()
         Try

@@ -127,9 +127,9 @@ Partial Public Class Main
 
         Else
 
-            Dim NEW_P_6 As New ComponentFactory.Krypton.Toolkit.KryptonListItem
-            NEW_P_6.ShortText = OpenFileDialog1.FileName
-            KryptonListBox2.Items.Add(NEW_P_6)
+            Dim app_item As New ComponentFactory.Krypton.Toolkit.KryptonListItem
+            app_item.ShortText = OpenFileDialog1.FileName
+            KryptonListBox2.Items.Add(app_item)
 
         End If
 
@@ -242,7 +242,7 @@ Partial Public Class Main
         Date_Time_Done = False
         cpu_for = 0
         ram_for = 0
-        time_remainig = 0
+        time_passed = 0
         KryptonButton6.Enabled = False
         KryptonHeaderGroup2.Enabled = False
         KryptonButton7.Enabled = True
@@ -318,10 +318,10 @@ Partial Public Class Main
         If Programs_Done = False Then
             count_prcs = 0
             For Each item As ComponentFactory.Krypton.Toolkit.KryptonListItem In KryptonListBox1.Items
-                For Each item1 As Process In Process.GetProcesses
+                For Each running As Process In Process.GetProcesses
                     ' ProcessName has no path or extension, so list entries must be in that form
                     ' to match.
-                    If item.ShortText = item1.ProcessName Then
+                    If item.ShortText = running.ProcessName Then
                         count_prcs = count_prcs + 1
                     End If
                 Next
@@ -340,10 +340,7 @@ Partial Public Class Main
     Private Sub Cpu_Engine()
 
         If Cpu_Done = False Then
-            Cpu_Usage = _
-                CpuUsage.
-                Create.
-                Query
+            Cpu_Usage = CpuUsage.Create.Query
             ' Only ticks below the level add to the count, and a higher reading does not reset it,
             ' so the ticks need not be consecutive.
             CountDown.ToolStripLabel2.Text = CND(2) & " " & Cpu_Usage
@@ -380,11 +377,11 @@ Partial Public Class Main
     Private Sub Time_Engine()
 
         If Time_Done = False Then
-            time_remainig = time_remainig + 1
+            time_passed = time_passed + 1
             ' With 5 minutes set, the limit is 300; after 10 ticks the label shows 290.
-            CountDown.ToolStripLabel5.Text = CND(4) & " " & Int(KryptonNumericUpDown4.Value * 60 - time_remainig) & " " & secs
+            CountDown.ToolStripLabel5.Text = CND(4) & " " & Int(KryptonNumericUpDown4.Value * 60 - time_passed) & " " & secs
             ' Strictly greater, so with 5 minutes the flag is set on tick 301.
-            If time_remainig > KryptonNumericUpDown4.Value * 60 Then
+            If time_passed > KryptonNumericUpDown4.Value * 60 Then
                 CountDown.ToolStripLabel5.Text = CND(4) & " " & CND(5)
                 Time_Done = True
             End If

@@ -75,7 +75,7 @@ Partial Public Class Main
     Private Progs_Remaining As Integer
     Private Cpu_Usage As Integer
     Private Ram_Free As Integer
-    Private time_remainig As Integer
+    Private time_passed As Integer
     Private cpu_for As Integer
     Private ram_for As Integer
     Private force_shutdown As Boolean
