@@ -125,7 +125,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
+    Private Sub kryptonbutton1_SelectSound(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
 
         Dim dir As String
 
@@ -238,32 +238,20 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ShutdownToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShutdownToolStripMenuItem.Click
-
-        Dim dir As String
-        dir = Environment.SystemDirectory
         ' "-t 0" gives no delay, so shutdown starts at once. The process window is hidden.
-        Shell(dir & "\shutdown.exe -s -t 0", AppWinStyle.Hide)
+        Shell(Environment.SystemDirectory & "\shutdown.exe -s -t 0", AppWinStyle.Hide)
     End Sub
     Private Sub RestartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestartToolStripMenuItem.Click
-
-        Dim dir As String
-        dir = Environment.SystemDirectory
         ' Restart with no delay.
-        Shell(dir & "\shutdown.exe -r -t 0", AppWinStyle.Hide)
+        Shell(Environment.SystemDirectory & "\shutdown.exe -r -t 0", AppWinStyle.Hide)
     End Sub
     Private Sub StandByToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StandByToolStripMenuItem.Click
-
-        Dim dir As String
-        dir = Environment.SystemDirectory
         ' Stand-by hibernates, as the method list does.
-        Shell(dir & "\shutdown.exe -h", AppWinStyle.Hide)
+        Shell(Environment.SystemDirectory & "\shutdown.exe -h", AppWinStyle.Hide)
     End Sub
     Private Sub LogOffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogOffToolStripMenuItem.Click
-
-        Dim dir As String
-        dir = Environment.SystemDirectory
         ' Log-off with no delay.
-        Shell(dir & "\shutdown.exe -l -t 0", AppWinStyle.Hide)
+        Shell(Environment.SystemDirectory & "\shutdown.exe -l -t 0", AppWinStyle.Hide)
     End Sub
 
     Private Sub Kryptoncheckbox4_SoundDialog() Handles Kryptoncheckbox4.CheckedChanged

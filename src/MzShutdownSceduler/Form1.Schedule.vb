@@ -180,51 +180,51 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub shutdownmethod()
-        Dim strtm1 As String = Environment.SystemDirectory
+        Dim dir As String = Environment.SystemDirectory
         ' Kryptoncheckbox7 adds a delay of NumericUpDown7 seconds through -t, and
         ' Kryptoncheckbox10 adds -f to force programs to close.
         If Kryptoncheckbox7.Checked = True And Kryptoncheckbox10.Checked = True Then
-            Dim strtttml As Integer = Convert.ToInt32(NumericUpDown7.Value)
+            Dim delay As Integer = Convert.ToInt32(NumericUpDown7.Value)
             If ComboBox1.Text = "Shutdown" Then
-                Shell(strtm1 + "\shutdown.exe -s -f -t " & strtttml, AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -s -f -t " & delay, AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Restart" Then
-                Shell(strtm1 + "\shutdown.exe -r -f -t " & strtttml, AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -r -f -t " & delay, AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Hibernate" Then
                 ' Hibernate is given no -t in any branch.
-                Shell(strtm1 + "\shutdown.exe -h -f", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -h -f", AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Log off" Then
-                Shell(strtm1 + "\shutdown.exe -l -f -t " & strtttml, AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -l -f -t " & delay, AppWinStyle.Hide)
             End If
         ElseIf Kryptoncheckbox7.Checked = False And Kryptoncheckbox10.Checked = True Then
             If ComboBox1.Text = "Shutdown" Then
-                Shell(strtm1 + "\shutdown.exe -s -t 0 -f", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -s -t 0 -f", AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Restart" Then
-                Shell(strtm1 + "\shutdown.exe -r -t 0 -f", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -r -t 0 -f", AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Hibernate" Then
-                Shell(strtm1 + "\shutdown.exe -h -f", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -h -f", AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Log off" Then
-                Shell(strtm1 + "\shutdown.exe -l -t 0 -f", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -l -t 0 -f", AppWinStyle.Hide)
             End If
         ElseIf Kryptoncheckbox7.Checked = True And Kryptoncheckbox10.Checked = False Then
-            Dim strtttml As Integer = Convert.ToInt32(NumericUpDown7.Value)
+            Dim delay As Integer = Convert.ToInt32(NumericUpDown7.Value)
             If ComboBox1.Text = "Shutdown" Then
-                Shell(strtm1 + "\shutdown.exe -s -t " & strtttml, AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -s -t " & delay, AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Restart" Then
-                Shell(strtm1 + "\shutdown.exe -r -t " & strtttml, AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -r -t " & delay, AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Hibernate" Then
-                Shell(strtm1 + "\shutdown.exe -h", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -h", AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Log off" Then
-                Shell(strtm1 + "\shutdown.exe -l -t " & strtttml, AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -l -t " & delay, AppWinStyle.Hide)
             End If
         ElseIf Kryptoncheckbox7.Checked = False And Kryptoncheckbox10.Checked = False Then
             If ComboBox1.Text = "Shutdown" Then
-                Shell(strtm1 + "\shutdown.exe -s -t 0", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -s -t 0", AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Restart" Then
-                Shell(strtm1 + "\shutdown.exe -r -t 0", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -r -t 0", AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Hibernate" Then
-                Shell(strtm1 + "\shutdown.exe -h", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -h", AppWinStyle.Hide)
             ElseIf ComboBox1.Text = "Log off" Then
-                Shell(strtm1 + "\shutdown.exe -l -t 0", AppWinStyle.Hide)
+                Shell(dir + "\shutdown.exe -l -t 0", AppWinStyle.Hide)
             End If
         End If
         ' This runs even when ComboBox1.Text matches none of the four actions, in which case no
@@ -283,7 +283,7 @@ Partial Public Class Form1
                 Dim perfshort As Int16
                 perf = PerfCount.NextValue
                 ' The value is truncated to whole percent for the label and progress bar.
-                perfshort = Int(perf.ToString)
+                perfshort = Int(perf)
                 Form2.ToolStripLabel3.Text = "Cpu Usage: " & perfshort & "%"
                 Form2.ToolStripProgressBar3.Value = perfshort
                 ' Low CPU must hold on NumericUpDown2 + 1 consecutive ticks. A single tick above
@@ -348,7 +348,7 @@ Partial Public Class Form1
                 Dim perf As Single
                 Dim perfshort2 As String
                 perf = perfCount2.NextValue
-                perfshort2 = Int(perf.ToString)
+                perfshort2 = Int(perf)
                 Form2.ToolStripLabel5.Text = "Bytes Received/sec: " & Int(perfshort2)
                 If perfshort2 <= Convert.ToDouble(NumericUpDown8.Value) Then
                     ' Traffic must stay at or below NumericUpDown8 for NumericUpDown5 + 1

@@ -48,8 +48,7 @@ Partial Public Class Form1
     ''' set as far as it can; pages come back on demand.
     ''' </summary>
     Private Sub ReduceMemory()
-        Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess
-        SetProcessWorkingSetSize(myProcess.Handle, -1, -1)
+        SetProcessWorkingSetSize(System.Diagnostics.Process.GetCurrentProcess.Handle, -1, -1)
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim CheckMemA As Integer
@@ -73,8 +72,8 @@ Partial Public Class Form1
         Dim Counter As Integer = 0
         ' The running copy matches its own name, so the first match is always expected. Only a
         ' second match means another copy is open.
-        For Each Process As Process In Process.GetProcesses
-            If Process.ProcessName = "MzShutdownScheduler" Then
+        For Each running As Process In Process.GetProcesses
+            If running.ProcessName = "MzShutdownScheduler" Then
                 ' True only once Counter is already 1, which is the second process with this name.
                 ' End stops this copy after its notice, before a closing could store the empty
                 ' window's values over the options of the copy that runs. End disposes nothing, so
