@@ -6,7 +6,15 @@ Public Class Dialog1
     ''' </summary>
     Private Sub Dialog1_Load() Handles Me.Load
         ListBox1.Items.Clear()
-        For Each name As String In Process.GetProcesses().Select(Function(p) p.ProcessName).Distinct().OrderBy(Function(n) n)
+        Dim names As New SortedSet(Of String)
+        For Each running As Process In Process.GetProcesses()
+            ' A process that ends while the list is read has no name to give; it is skipped.
+            Try
+                names.Add(running.ProcessName)
+            Catch
+            End Try
+        Next
+        For Each name As String In names
             ListBox1.Items.Add(name)
         Next
     End Sub

@@ -315,7 +315,7 @@ Partial Public Class Form1
                         ' The process list is fetched again for every listed name. Each running
                         ' instance of a matching name adds to the count, so two copies of one
                         ' program count as 2.
-                        processList = Process.GetProcesses()
+                        processList = Process.GetProcessesByName(listviewitem1.Text)
                         For Each thePro As Process In processList
                             listviewst = Form2.ToolStripKryptontextbox1.Text
                             ' ProcessName has no ".exe" extension, so list entries must match it

@@ -72,7 +72,7 @@ Partial Public Class Form1
         Dim Counter As Integer = 0
         ' The running copy matches its own name, so the first match is always expected. Only a
         ' second match means another copy is open.
-        For Each running As Process In Process.GetProcesses
+        For Each running As Process In Process.GetProcessesByName("MzShutdownScheduler")
             If running.ProcessName = "MzShutdownScheduler" Then
                 ' True only once Counter is already 1, which is the second process with this name.
                 ' End stops this copy after its notice, before a closing could store the empty

@@ -310,7 +310,7 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Every watched name is compared against every running process on each tick. Several instances
+    ''' Every watched name is looked up among the running processes on each tick. Several instances
     ''' of one program each add to the count.
     ''' </summary>
     Private Sub Programs_Engine()
@@ -318,7 +318,7 @@ Partial Public Class Main
         If Programs_Done = False Then
             count_prcs = 0
             For Each item As ComponentFactory.Krypton.Toolkit.KryptonListItem In KryptonListBox1.Items
-                For Each running As Process In Process.GetProcesses
+                For Each running As Process In Process.GetProcessesByName(item.ShortText)
                     ' ProcessName has no path or extension, so list entries must be in that form
                     ' to match.
                     If item.ShortText = running.ProcessName Then
